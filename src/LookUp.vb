@@ -1,0 +1,17 @@
+Public Class LookUp
+    Private Sub lUp_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles lUp.Navigating
+        ' Allows one navigation per "frm1" flag, because the flag is cleared after it.
+        If l1.Text = "frm1" Then
+            bss()
+
+            l1.Text = ""
+
+
+        Else
+            lUp.Stop()
+        End If
+    End Sub
+    Sub bss()
+       
+    End Sub
+End Class
