@@ -15,7 +15,7 @@ Public Class SPQUIZ
         Button1.Enabled = False
         Button2.Enabled = True
         Dim rm As Random = New System.Random
-        Dim random As Integer = rm.Next(1, Form1.ListBox1.Items.Count - 1)
+        Dim random As Integer = rm.Next(0, Form1.ListBox1.Items.Count)
 
 
         Form1.ListBox1.SelectedIndex = random
