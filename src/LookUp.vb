@@ -12,6 +12,8 @@ Public Class LookUp
         End If
     End Sub
     Sub bss()
-       
+        ' The page the main window asked for is loading: show it in front.
+        Me.Show()
+        Me.BringToFront()
     End Sub
 End Class
