@@ -2,7 +2,7 @@ Public Class LookUp
     Private Sub lUp_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles lUp.Navigating
         ' Allows one navigation per "frm1" flag, because the flag is cleared after it.
         If l1.Text = "frm1" Then
-            bss()
+            ShowPage()
 
             l1.Text = ""
 
@@ -11,7 +11,7 @@ Public Class LookUp
             lUp.Stop()
         End If
     End Sub
-    Sub bss()
+    Sub ShowPage()
         ' The page the main window asked for is loading: show it in front.
         Me.Show()
         Me.BringToFront()
