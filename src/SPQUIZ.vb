@@ -6,7 +6,7 @@ Public Class SPQUIZ
     Dim statint As Integer
     Dim points As Integer
     Dim tWord As String
-    Dim word As SpVoice = New SpVoice
+    Dim voice As SpVoice = New SpVoice
     Dim exword As SpVoice = New SpVoice
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -20,7 +20,7 @@ Public Class SPQUIZ
 
         Form1.ListBox1.SelectedIndex = random
         tWord = Form1.ListBox1.SelectedItem.ToString()
-        word.Speak(tWord)
+        voice.Speak(tWord)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -84,6 +84,6 @@ Public Class SPQUIZ
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        word.Speak(tWord)
+        voice.Speak(tWord)
     End Sub
 End Class
