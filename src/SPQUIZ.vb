@@ -15,10 +15,7 @@ Public Class SPQUIZ
         Button1.Enabled = False
         Button2.Enabled = True
         Dim rm As Random = New System.Random
-        Dim random As Integer = rm.Next(0, Form1.ListBox1.Items.Count)
-
-
-        Form1.ListBox1.SelectedIndex = random
+        Form1.ListBox1.SelectedIndex = rm.Next(0, Form1.ListBox1.Items.Count)
         tWord = Form1.ListBox1.SelectedItem.ToString()
         voice.Speak(tWord)
     End Sub
