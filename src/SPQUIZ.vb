@@ -60,7 +60,7 @@ Public Class SPQUIZ
 
     End Sub
 
-    Private Sub SpellTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SPQUIZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Check and Repeat stay off until a word is spoken, so tWord is set before they run.
         Button3.Enabled = False
         Button2.Enabled = False
