@@ -3,7 +3,6 @@ Imports SpeechLib
 Public Class SPQUIZ
     Dim correct As New Hashtable
     Dim wrong As New Hashtable
-    Dim statint As Integer
     Dim points As Integer
     Dim tWord As String
     Dim voice As SpVoice = New SpVoice
@@ -31,15 +30,13 @@ Public Class SPQUIZ
             points += 1
             ' Next excludes its upper bound, so this yields 1 to Count; with 6 messages, keys 1 to
             ' 6 all match.
-            statint = wrandom.Next(1, correct.Count + 1)
-            stat.Text = correct(statint)
+            stat.Text = correct(wrandom.Next(1, correct.Count + 1))
             score.Text = points
             Button2.Enabled = False
         Else
             Button1.Enabled = True
             points -= 1
-            statint = wrandom.Next(1, wrong.Count + 1)
-            stat.Text = wrong(statint)
+            stat.Text = wrong(wrandom.Next(1, wrong.Count + 1))
             score.Text = points
             rightword.Text = tWord
             Button2.Enabled = False
